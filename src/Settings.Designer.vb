@@ -47,7 +47,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("""COM2""")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("COM2")>  _
         Public Property ComVar() As String
             Get
                 Return CType(Me("ComVar"),String)

@@ -2,6 +2,7 @@ Public Class AppTests
     ' Starts the program, changes ComVar in its window, closes it, and reads what was saved.
     <Fact>
     Public Sub ClosingTheWindowSavesTheSettings()
+        Assert.Equal("COM2", Global.My.MySettings.Default.ComVar)
         Dim closeWindow As EventHandler = Nothing
         closeWindow = Sub(sender, e)
                           RemoveHandler Application.Idle, closeWindow
